@@ -17,8 +17,8 @@ Partial Public Class frmMain
         Try
             If mbImagePresent Then
 
-                If Tab.SelectedIndex = 3 And mShapeRangeButton IsNot Nothing Then
-                    ' On the button tab, the output size follows the button's share of the slide.
+                If Tab.SelectedIndex = 2 And mShapeRangeButton IsNot Nothing Then
+                    ' On the 3D Status Button tab, the output size follows the button's share of the slide.
                     ' Example: a shape 360 points wide on a 720-point slide gives half of
                     ' gSlideWidth_150.
                     NumScaleWidth.Text = Round(mShapeRangeButton.Width / objPPTApp.ActivePresentation.PageSetup.SlideWidth * gSlideWidth_150, 0)
@@ -255,7 +255,7 @@ Partial Public Class frmMain
     Public Sub read_shapes_tab_1()
 
         'Entry from shapes in PPT
-        If Not objPPTApp Is Nothing And Not objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionNone And (objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionShapes Or objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionText) Then
+        If Not objPPTApp Is Nothing AndAlso Not objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionNone AndAlso (objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionShapes Or objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionText) Then
             ' Size comes from the first selected shape only, scaled from slide points to the pixel
             ' size given by gSlideWidth_150 and gSlideHeight_150. The copy below takes the whole
             ' selection.
@@ -281,7 +281,7 @@ Partial Public Class frmMain
         Try
 
             'Entry from shapes in PPT
-            If Not objPPTApp Is Nothing And Not objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionNone And (objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionShapes Or objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionText) Then
+            If Not objPPTApp Is Nothing AndAlso Not objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionNone AndAlso (objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionShapes Or objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionText) Then
                 ' Every shape after the first counts as a displaced overlay.
                 ShapeCount.Text = "Displaced shapes: " & objPPTApp.ActiveWindow.Selection.ShapeRange.Count - 1
 
@@ -347,7 +347,7 @@ Partial Public Class frmMain
 
         Try
             'Entry from shapes in PPT
-            If Not objPPTApp Is Nothing And Not objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionNone And (objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionShapes Or objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionText) Then
+            If Not objPPTApp Is Nothing AndAlso Not objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionNone AndAlso (objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionShapes Or objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionText) Then
                 ' The button range must have been set beforehand. Without it both state previews
                 ' are cleared and nothing in the presentation is changed.
                 If mShapeRangeButton Is Nothing Then

@@ -24,7 +24,7 @@ Public Class frmSlideSize
         End If
     End Sub
 
-    Private Sub cboPpi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboPpi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPpi.TextChanged
         If Val(cboPpi.Text) > 0 Then
             iPPi = Val(cboPpi.Text)
         End If
