@@ -315,7 +315,7 @@ Partial Public Class frmMain
             ' The lock test runs only for an existing file. In the overwrite path the file was
             ' just deleted, so the test is skipped.
             If Not File.Exists(sPath) OrElse Not IsFileOpen(sPath) Then
-                imgResult.Save(sPath, Imaging.ImageFormat.Png)
+                imgResult.Save(Path.GetFullPath(sPath), Imaging.ImageFormat.Png)
             Else
                 MsgBox("The file: '" & Path.GetFileName(sPath) & "' is open (Maybe it's in use in HSTouch)" & vbCrLf _
                        & vbCrLf _
@@ -463,8 +463,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub CopyPNGToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyPNGToolStripMenuItem.Click
-        ' imgSelected is set by whichever picture box was right-clicked.
-        Clipboard.SetDataObject(imgSelected)
+        ' imgSelected is set by whichever picture box was right-clicked. SetImage stores it in the
+        ' Bitmap format; Mono keeps nothing readable for a bare SetDataObject(image).
+        Clipboard.SetImage(imgSelected)
     End Sub
 
 

@@ -318,6 +318,8 @@ Public Class frmTools
     End Sub
 
     Private Sub frmTools_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Manual, so the saved location is kept: Mono applies CenterScreen after Load, not before it.
+        Me.StartPosition = FormStartPosition.Manual
         Me.Location = My.Settings.frmToolsLocation
         ' The designer starts the form horizontal and turn_form toggles, so it is called only when
         ' the saved orientation differs.

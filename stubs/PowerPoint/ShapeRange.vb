@@ -122,6 +122,11 @@ Namespace Microsoft.Office.Interop.PowerPoint
             End Select
         End Sub
 
+        ''' <summary>Points to pixels at 150 ppi.</summary>
+        Private Shared Function Px(ByVal points As Single) As Integer
+            Return CInt(Math.Round(CDbl(points) * 150 / 72))
+        End Function
+
         Private Shared Sub Swap(ByVal lst As List(Of Shape), ByVal i As Integer)
             Dim o = lst(i)
             lst(i) = lst(i + 1)
@@ -133,12 +138,10 @@ Namespace Microsoft.Office.Interop.PowerPoint
         ''' bounding box and puts it on the clipboard as PNG bytes under the format name "PNG".
         ''' </summary>
         Public Sub Copy()
-            Const PPI_SCALE As Single = 150.0F / 72.0F
-            Dim bmp As New Bitmap(Math.Max(1, CInt(Math.Ceiling(Width * PPI_SCALE))), Math.Max(1, CInt(Math.Ceiling(Height * PPI_SCALE))))
+            Dim bmp As New Bitmap(Math.Max(1, Px(Width)), Math.Max(1, Px(Height)))
             Using gr = Graphics.FromImage(bmp)
                 For Each oShape In Presentation.Running.Shapes.FindAll(Function(s) mShapes.Contains(s))
-                    Dim rc As New Rectangle(CInt((oShape.Left - Left) * PPI_SCALE), CInt((oShape.Top - Top) * PPI_SCALE),
-                                            CInt(oShape.Width * PPI_SCALE), CInt(oShape.Height * PPI_SCALE))
+                    Dim rc As New Rectangle(Px(oShape.Left - Left), Px(oShape.Top - Top), Px(oShape.Width), Px(oShape.Height))
                     Dim clr = oShape.Colour
                     If oShape.ColorType = 2 Then
                         Dim g = CInt(clr.R * 0.3 + clr.G * 0.59 + clr.B * 0.11)
