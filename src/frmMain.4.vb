@@ -483,7 +483,8 @@ Partial Public Class frmMain
     Private Sub cmdExplorer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExplorer.Click
         Try
 
-            Process.Start("explorer.exe", lblRootPath.Text & "\" & lstSkins.SelectedItem)
+            ' Quoted, so a backslash reaches Explorer as it is (Mono splits arguments as a shell does).
+            Process.Start("explorer.exe", """" & lblRootPath.Text & "\" & lstSkins.SelectedItem & """")
 
         Catch ex As Exception
 
