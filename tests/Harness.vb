@@ -7,6 +7,13 @@ Public Module Harness
 
     Public Const HSTOUCH_KEY As String = "HKEY_CURRENT_USER\Software\HomeSeer Technologies LLC\HSTouchDesigner"
 
+    ''' <summary>One temporary folder for this run's files, emptied when the run starts.</summary>
+    Private ReadOnly mTemp As New Lazy(Of String)(Function()
+                                                      Dim sDir = Path.Combine(Path.GetTempPath(), "Powerpoint2HSTouch.Tests")
+                                                      If Directory.Exists(sDir) Then Directory.Delete(sDir, True)
+                                                      Return Directory.CreateDirectory(sDir).FullName
+                                                  End Function)
+
     ''' <summary>Runs the test body on a new STA thread and rethrows what it threw.</summary>
     Public Sub OnUiThread(ByVal body As Action)
         Dim exFailed As Exception = Nothing
@@ -27,7 +34,7 @@ Public Module Harness
 
     ''' <summary>Writes a presentation for the stand-in and points POWERPOINT_STANDIN at it.</summary>
     Public Function StartPowerPoint(ByVal ParamArray shapeLines() As String) As String
-        Dim sFile = Path.Combine(Path.GetTempPath(), "pp-" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim sFile = Path.Combine(mTemp.Value, "pp-" & Guid.NewGuid().ToString("N") & ".txt")
         File.WriteAllLines(sFile, {"Test Deck.pptx, 720, 540"}.Concat(shapeLines).ToArray())
         Environment.SetEnvironmentVariable("POWERPOINT_STANDIN", sFile)
         Return sFile
@@ -39,7 +46,7 @@ Public Module Harness
 
     ''' <summary>A skins root with the given skin folders, set in the registry as the designer would.</summary>
     Public Function MakeSkinsRoot(ByVal ParamArray skins() As String) As String
-        Dim sRoot = Path.Combine(Path.GetTempPath(), "skins-" & Guid.NewGuid().ToString("N"))
+        Dim sRoot = Path.Combine(mTemp.Value, "skins-" & Guid.NewGuid().ToString("N"))
         For Each s In skins
             Directory.CreateDirectory(Path.Combine(sRoot, s))
         Next
