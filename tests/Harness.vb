@@ -90,9 +90,13 @@ Public Module Harness
         End Using
     End Function
 
-    ''' <summary>The size of a saved PNG, read without keeping the file open.</summary>
+    ''' <summary>A saved PNG, read without keeping the file open.</summary>
+    Public Function SavedImage(ByVal sFile As String) As Image
+        Return Image.FromStream(New MemoryStream(File.ReadAllBytes(sFile)))
+    End Function
+
     Public Function SavedSize(ByVal sFile As String) As Size
-        Using img = Image.FromStream(New MemoryStream(File.ReadAllBytes(sFile)))
+        Using img = SavedImage(sFile)
             Return img.Size
         End Using
     End Function

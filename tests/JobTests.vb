@@ -99,7 +99,7 @@ Public Class JobTests
                            frm.lstSkins.SelectedIndex = 0
                            frm.txtButtonPair.Text = "knob"
                            frm.cmdButtonPair.PerformClick()
-                           Assert.Equal(PngBytes(frm.picResultNormal.Image), PngBytes(Image.FromStream(New MemoryStream(File.ReadAllBytes(Path.Combine(sSkin, "Buttons/knob-norm.png"))))))
+                           Assert.Equal(PngBytes(frm.picResultNormal.Image), PngBytes(SavedImage(Path.Combine(sSkin, "Buttons/knob-norm.png"))))
                            Assert.True(File.Exists(Path.Combine(sSkin, "Buttons/knob-pressed.png")))
                        End Using
                    End Sub)

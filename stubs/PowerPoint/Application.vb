@@ -112,22 +112,23 @@ Namespace Microsoft.Office.Interop.PowerPoint
             mStamp = File.GetLastWriteTimeUtc(mFile)
             Dim lstRead As New List(Of Shape)
             Dim bHeader As Boolean = True
+            Dim num = Function(x As String) Single.Parse(x, Globalization.CultureInfo.InvariantCulture)
             For Each sLine In File.ReadAllLines(mFile)
                 If sLine.Trim() = "" OrElse sLine.TrimStart().StartsWith("#") Then Continue For
                 Dim f = Array.ConvertAll(sLine.Split(","c), Function(x) x.Trim())
                 If bHeader Then
                     Name = f(0)
-                    PageSetup.SlideWidth = Single.Parse(f(1), Globalization.CultureInfo.InvariantCulture)
-                    PageSetup.SlideHeight = Single.Parse(f(2), Globalization.CultureInfo.InvariantCulture)
+                    PageSetup.SlideWidth = num(f(1))
+                    PageSetup.SlideHeight = num(f(2))
                     bHeader = False
                     Continue For
                 End If
                 Dim oShape = Shapes.Find(Function(s) s.Name = f(0))
                 If oShape Is Nothing Then oShape = New Shape With {.Name = f(0)}
-                oShape.Left = Single.Parse(f(1), Globalization.CultureInfo.InvariantCulture)
-                oShape.Top = Single.Parse(f(2), Globalization.CultureInfo.InvariantCulture)
-                oShape.Width = Single.Parse(f(3), Globalization.CultureInfo.InvariantCulture)
-                oShape.Height = Single.Parse(f(4), Globalization.CultureInfo.InvariantCulture)
+                oShape.Left = num(f(1))
+                oShape.Top = num(f(2))
+                oShape.Width = num(f(3))
+                oShape.Height = num(f(4))
                 oShape.Colour = ColorTranslator.FromHtml(f(5))
                 oShape.Selected = f.Length > 6 AndAlso f(6) = "*"
                 lstRead.Add(oShape)
