@@ -238,6 +238,9 @@ Public Class frmTools
     Private Sub Other_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
                                                                 framePanel.MouseMove, _
                                                                 ToolStrip.MouseMove, bHV.MouseMove
+        ' Mono also sends the strip and the frame MouseMove while the pointer is on a button: that keeps it armed.
+        Dim oItem = If(sender Is bHV, Nothing, ToolStrip.GetItemAt(ToolStrip.PointToClient(sender.PointToScreen(e.Location))))
+        If TypeOf oItem Is ToolStripButton AndAlso oItem IsNot bHV Then Exit Sub
         sLastButtonMouse = ""
     End Sub
 

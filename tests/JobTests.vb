@@ -182,6 +182,11 @@ Public Class JobTests
                            Assert.True(tools.Visible)
                            Dim click = Sub(btn As ToolStripItem)
                                            Raise(btn, "OnMouseEnter", EventArgs.Empty)
+                                           ' Mono then sends the strip and the frame a MouseMove at the button's place.
+                                           Dim p = New Point(btn.Bounds.X + btn.Width \ 2, btn.Bounds.Y + btn.Height \ 2)
+                                           Raise(tools.ToolStrip, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y, 0))
+                                           p = tools.framePanel.PointToClient(tools.ToolStrip.PointToScreen(p))
+                                           Raise(tools.framePanel, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y, 0))
                                            btn.PerformClick()
                                        End Sub
                            click(tools.b3DIn)
