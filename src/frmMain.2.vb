@@ -55,7 +55,9 @@ Partial Public Class frmMain
             gbNoTXTChangeTrig = False
             Debug.WriteLine("Leaving Main Activated")
         Catch ex As Exception
-            ' Exceptions are shown in a message box and not rethrown.
+            ' Exceptions are shown in a message box and not rethrown; the flag is cleared, so the next
+            ' activation reads the shapes again.
+            gbNoTXTChangeTrig = False
             MsgBox("Error in Activation routine: " & ex.ToString)
         End Try
     End Sub

@@ -105,4 +105,20 @@ Public Module Harness
         Return New MouseEventArgs(button, 1, 1, 1, 0)
     End Function
 
+    ''' <summary>Runs the body, answering each modal box it opens as a user would; returns the boxes' titles.</summary>
+    Public Function ClosingDialogs(ByVal body As Action, Optional ByVal answer As DialogResult = DialogResult.Cancel) As List(Of String)
+        Dim lstTitles As New List(Of String)
+        Using tmr As New Timer With {.Interval = 200}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frm In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                         lstTitles.Add(frm.Text)
+                                         frm.DialogResult = answer
+                                     Next
+                                 End Sub
+            tmr.Start()
+            body()
+        End Using
+        Return lstTitles
+    End Function
+
 End Module

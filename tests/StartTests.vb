@@ -19,6 +19,14 @@ Public Class StartTests
                            Assert.Equal("H: 720 pixel", frm.SlideHeightPixel96.Text)
                            Assert.Matches("^W: (25\.4 cm|10 inch)$", frm.PysicalSlideWidth.Text)
                            Assert.Equal("W: 300 Pixel", frm.Shape1Width.Text)
+
+                           ' A slide 0 points wide makes reading the shapes fail; a later activation reads them again.
+                           Dim sFile = StartPowerPoint("Button, 72, 72, 72, 72, SteelBlue, *")
+                           File.WriteAllText(sFile, File.ReadAllText(sFile).Replace(", 720,", ", 0,"))
+                           Assert.Single(ClosingDialogs(Sub() Raise(frm, "OnActivated", EventArgs.Empty)))
+                           StartPowerPoint("Button, 72, 72, 72, 72, SteelBlue, *")
+                           Raise(frm, "OnActivated", EventArgs.Empty)
+                           Assert.Equal("W: 150 Pixel", frm.Shape1Width.Text)
                        End Using
                    End Sub)
     End Sub
