@@ -290,8 +290,8 @@ Partial Public Class frmMain
                 Me.Shape1Heigth.Text = "H: " & iShape1Height & " Pixel"
                 Me.Shape1Width.Text = "W: " & iShape1Width & " Pixel"
 
-                ' If the normal image fails, only its preview is hidden. The pressed and restore
-                ' passes still run.
+                ' If the normal or the pressed image fails, only its preview is hidden. The passes
+                ' after it still run, so the shapes are always put back.
                 Try
                     objPPTApp.ActiveWindow.Selection.ShapeRange.Copy()
                     get_shapes_and_process()
@@ -311,10 +311,14 @@ Partial Public Class frmMain
                     objPPTApp.ActiveWindow.Selection.ShapeRange(i).Left = objPPTApp.ActiveWindow.Selection.ShapeRange(i).Left + Val(txtDisplacement.Text)
                     objPPTApp.ActiveWindow.Selection.ShapeRange(i).Top = objPPTApp.ActiveWindow.Selection.ShapeRange(i).Top + Val(txtDisplacement.Text)
                 Next
-                objPPTApp.ActiveWindow.Selection.ShapeRange.Copy()
-                get_shapes_and_process()
-                Me.PicResultPressed.Image = imgResult
-                Me.PicResultPressed.Visible = True
+                Try
+                    objPPTApp.ActiveWindow.Selection.ShapeRange.Copy()
+                    get_shapes_and_process()
+                    Me.PicResultPressed.Image = imgResult
+                    Me.PicResultPressed.Visible = True
+                Catch ex As Exception
+                    Me.PicResultPressed.Visible = False
+                End Try
 
                 ' Undoes the pressed state. The bevel is set to Circle whatever it was before, and
                 ' the shift reads the same text box again, so its value must not change between

@@ -60,12 +60,16 @@ Partial Public Class frmMain
 
                         ' ==============================
                         ' Get the Pressed button
-                        objPPTApp.ActiveWindow.Selection.ShapeRange.Copy()
-                        ' This pass is not guarded. An exception here jumps to the outer Catch
-                        ' before the shapes are moved back and the bevel is changed.
-                        get_shapes_and_process()
-                        PicResultPressed.Image = imgResult
-                        PicResultPressed.Visible = True
+                        Try
+                            objPPTApp.ActiveWindow.Selection.ShapeRange.Copy()
+                            ' Guarded like the normal pass, so the shapes are moved back and the
+                            ' bevel is changed even when this image fails.
+                            get_shapes_and_process()
+                            PicResultPressed.Image = imgResult
+                            PicResultPressed.Visible = True
+                        Catch ex As Exception
+                            PicResultPressed.Visible = False
+                        End Try
 
 
                         ' ======================================

@@ -94,6 +94,10 @@ Public Class JobTests
 
                            frm.txtDisplacement.Text = "20"
                            Assert.NotEqual(bytesPressed, PngBytes(frm.PicResultPressed.Image))
+                           ' A pressed image too large to draw fails; the shapes and the bevel are put back all the same.
+                           ClosingDialogs(Sub() frm.txtDisplacement.Text = "100000")
+                           Assert.Equal(96.0F, Shape("Icon").Left)
+                           Assert.Equal(MsoBevelType.msoBevelCircle, Shape("Button").BevelTopType)
 
                            frm.lstSkins.Items.Add("Demo")
                            frm.lstSkins.SelectedIndex = 0
