@@ -423,7 +423,7 @@ Partial Public Class frmMain
                         mShapeRangeText.Left = mShapeRangeText.Left - Val(txtStatusDisplacement.Text)
                         mShapeRangeText.Top = mShapeRangeText.Top - Val(txtStatusDisplacement.Text)
                     End If
-                    If Not mShapeRangePressed Is Nothing Then
+                    If Not mShapeRangeNormal Is Nothing And Not mShapeRangePressed Is Nothing Then
                         mShapeRangePressed.Left = sngStartLeftPressed
                         mShapeRangePressed.Top = sngStartTopPressed
                     End If

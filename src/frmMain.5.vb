@@ -143,9 +143,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub PicText_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicText.MouseDown
-        ' Left click captures the current selection as the text layer; other buttons clear it.
+        ' Left click captures the current shape or text selection as the text layer, as the button
+        ' slot does; other buttons, no PowerPoint or no such selection clear it.
         If ((e.Button And System.Windows.Forms.MouseButtons.Left) = _
-             System.Windows.Forms.MouseButtons.Left) Then
+             System.Windows.Forms.MouseButtons.Left) AndAlso Not objPPTApp Is Nothing AndAlso _
+            (objPPTApp.ActiveWindow.Selection.Type = Microsoft.Office.Interop.PowerPoint.PpSelectionType.ppSelectionShapes Or _
+             objPPTApp.ActiveWindow.Selection.Type = Microsoft.Office.Interop.PowerPoint.PpSelectionType.ppSelectionText) Then
             mShapeRangeText = objPPTApp.ActiveWindow.Selection.ShapeRange
             objPPTApp.ActiveWindow.Selection.ShapeRange.Copy()
             PicText.Image = Image.FromStream(Clipboard.GetData("PNG"))
@@ -157,9 +160,12 @@ Partial Public Class frmMain
         read_shapes_tab_3()
     End Sub
     Private Sub PicNormal_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicNormal.MouseDown
-        ' Left click captures the current selection as the normal image; other buttons clear it.
+        ' Left click captures the current selection as the normal image; as for the text slot,
+        ' anything else clears it.
         If ((e.Button And System.Windows.Forms.MouseButtons.Left) = _
-             System.Windows.Forms.MouseButtons.Left) Then
+             System.Windows.Forms.MouseButtons.Left) AndAlso Not objPPTApp Is Nothing AndAlso _
+            (objPPTApp.ActiveWindow.Selection.Type = Microsoft.Office.Interop.PowerPoint.PpSelectionType.ppSelectionShapes Or _
+             objPPTApp.ActiveWindow.Selection.Type = Microsoft.Office.Interop.PowerPoint.PpSelectionType.ppSelectionText) Then
             mShapeRangeNormal = objPPTApp.ActiveWindow.Selection.ShapeRange
             objPPTApp.ActiveWindow.Selection.ShapeRange.Copy()
             PicNormal.Image = Image.FromStream(Clipboard.GetData("PNG"))
@@ -170,9 +176,12 @@ Partial Public Class frmMain
         read_shapes_tab_3()
     End Sub
     Private Sub PicPressed_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicPressed.MouseDown
-        ' Left click captures the current selection as the pressed image; other buttons clear it.
+        ' Left click captures the current selection as the pressed image; as for the text slot,
+        ' anything else clears it.
         If ((e.Button And System.Windows.Forms.MouseButtons.Left) = _
-             System.Windows.Forms.MouseButtons.Left) Then
+             System.Windows.Forms.MouseButtons.Left) AndAlso Not objPPTApp Is Nothing AndAlso _
+            (objPPTApp.ActiveWindow.Selection.Type = Microsoft.Office.Interop.PowerPoint.PpSelectionType.ppSelectionShapes Or _
+             objPPTApp.ActiveWindow.Selection.Type = Microsoft.Office.Interop.PowerPoint.PpSelectionType.ppSelectionText) Then
             mShapeRangePressed = objPPTApp.ActiveWindow.Selection.ShapeRange
             objPPTApp.ActiveWindow.Selection.ShapeRange.Copy()
             PicPressed.Image = Image.FromStream(Clipboard.GetData("PNG"))

@@ -145,6 +145,15 @@ Public Class JobTests
 
                            Raise(frm.PicText, "OnMouseDown", Mouse(MouseButtons.Right))
                            Assert.Null(frm.PicText.Image)
+                           ' Without a normal graphic the pressed graphic stays where it is.
+                           Raise(frm.PicNormal, "OnMouseDown", Mouse(MouseButtons.Right))
+                           Assert.Equal(300.0F, Shape("On").Left)
+                           ' A left click with nothing selected leaves the slot empty.
+                           SelectOnly()
+                           For Each pic In {frm.PicText, frm.PicNormal, frm.PicPressed}
+                               Raise(pic, "OnMouseDown", Mouse(MouseButtons.Left))
+                               Assert.Null(pic.Image)
+                           Next
                        End Using
                    End Sub)
     End Sub
