@@ -4,10 +4,10 @@ Public Class frmSlideSize
 
     Public Sub display()
         iPPi = Val(cboPpi.Text)
-        ' Points are 1/72 inch. The starting values always use 150 ppi, so a 540 pt height shows
-        ' as 1125 px.
-        NumSlideHeight.Value = Round(objPPTApp.ActivePresentation.PageSetup.SlideHeight * 150 / 72, 0)
-        NumSlideWidth.Value = Round(objPPTApp.ActivePresentation.PageSetup.SlideWidth * 150 / 72, 0)
+        ' Points are 1/72 inch. The starting values use the chosen ppi, the same one OK converts
+        ' back with, so at 150 ppi a 540 pt height shows as 1125 px.
+        NumSlideHeight.Value = Round(objPPTApp.ActivePresentation.PageSetup.SlideHeight * iPPi / 72, 0)
+        NumSlideWidth.Value = Round(objPPTApp.ActivePresentation.PageSetup.SlideWidth * iPPi / 72, 0)
         bIsLoading = False
         Me.ShowDialog()
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then

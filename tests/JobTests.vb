@@ -179,6 +179,10 @@ Public Class JobTests
                            Assert.Matches("^W: (39\.69 cm|15\.63 inch)$", dlg.SlideWidth.Text)
                            ' 1500 pixels at 96 ppi are 15.625 inches: 1125 points.
                            Assert.Equal(1125.0F, New Microsoft.Office.Interop.PowerPoint.Application().ActivePresentation.PageSetup.SlideWidth)
+                           ' Opened again at 96 ppi, it shows those 1500 pixels, and OK keeps the slide.
+                           ClosingDialogs(Sub() frm.cmdSetSlideSize.PerformClick(), DialogResult.OK)
+                           Assert.Equal(1500D, dlg.NumSlideWidth.Value)
+                           Assert.Equal(1125.0F, New Microsoft.Office.Interop.PowerPoint.Application().ActivePresentation.PageSetup.SlideWidth)
                        End Using
                    End Sub)
     End Sub
