@@ -46,6 +46,11 @@ Public Class JobTests
                            frm.NumScaleHeight.Text = "40"
                            Raise(frm.NumScaleHeight, "ValidateEditText")
                            Assert.Equal("H:40 W:120", frm.StatusLabelResultSize.Text)
+
+                           Dim bEntered = False
+                           AddHandler frm.NumScaleWidth.enter, Sub() bEntered = True
+                           Raise(frm.NumScaleWidth, "OnEnter", EventArgs.Empty)
+                           Assert.True(bEntered)
                        End Using
                    End Sub)
     End Sub
