@@ -105,6 +105,8 @@ Partial Public Class frmMain
 
                 imgResult = bmpResult
                 gr.Dispose()
+                attr.Dispose()
+                bmpClipboard.Dispose()
             Else
                 ' Without an image, the clipboard image is passed through unscaled. The size label
                 ' is only updated when there is something to show.

@@ -178,8 +178,8 @@ Partial Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The default string is the "not found" sentinel. fill_skins_list compares against the
-            ' same text, so both places must match.
-            lblRootPath.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\HomeSeer Technologies LLC\HSTouchDesigner", "RootGraphicsPath", "- not set -")
+            ' same text, so both places must match. A missing key gives Nothing, not the default.
+            lblRootPath.Text = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\HomeSeer Technologies LLC\HSTouchDesigner", "RootGraphicsPath", "- not set -"), "- not set -")
 
             If lblRootPath.Text = "- not set -" Then
 
@@ -270,8 +270,7 @@ Partial Public Class frmMain
                 ElseIf Answer = MsgBoxResult.No Then
                     Dim ifileList As Integer = 1
                     Do While File.Exists(sAllPath)
-                        ' The name must contain at least one non-digit, or the suffix test runs
-                        ' past the start and Substring throws. Example: "knob12" is stripped to
+                        ' A name of digits only is stripped to nothing. Example: "knob12" is stripped to
                         ' "knob", the counter is appended to give "knob1", and this repeats with
                         ' "knob2" and so on until no file has that name.
                         sFileForeName = strip_numbers_at_end(sFileForeName) & ifileList
@@ -300,7 +299,7 @@ Partial Public Class frmMain
         sBase = sPath
         ' IsNumeric is tested on a growing tail of the string. It also accepts signs, so "v-2" is
         ' stripped to "v".
-        Do While IsNumeric(sBase.Substring(sBase.Length - (iNumer + 1), (iNumer + 1)))
+        Do While iNumer < sBase.Length AndAlso IsNumeric(sBase.Substring(sBase.Length - (iNumer + 1), (iNumer + 1)))
             iNumer += 1
         Loop
         Return sBase.Substring(0, sBase.Length - iNumer)
