@@ -4,7 +4,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Public Sub xx()
+    Public Sub read_shapes_3d_button()
         Dim r As PowerPoint.ShapeRange = Nothing
         Debug.WriteLine("Enter Read_shapes3")
 
@@ -157,7 +157,7 @@ Partial Public Class frmMain
             SlideHeightPixel150.Text = "H: -"
             SlideWidthPixel150.Text = "W: -"
 
-            ' Clearing this sends xx and enable_buttons into their no-PowerPoint branches.
+            ' Clearing this sends read_shapes_3d_button and enable_buttons into their no-PowerPoint branches.
             objPPTApp = Nothing
 
         End Try
