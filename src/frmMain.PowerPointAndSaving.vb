@@ -11,8 +11,8 @@ Partial Public Class frmMain
         Try
             If Not objPPTApp Is Nothing Then
 
-                ' Only shape (2) or text (3) selections have a ShapeRange to read.
-                If objPPTApp.ActiveWindow.Selection.Type <> 0 And (objPPTApp.ActiveWindow.Selection.Type = 2 Or objPPTApp.ActiveWindow.Selection.Type = 3) Then
+                ' Only shape or text selections have a ShapeRange to read.
+                If objPPTApp.ActiveWindow.Selection.Type <> PowerPoint.PpSelectionType.ppSelectionNone And (objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionShapes Or objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionText) Then
                     If Tab.SelectedIndex = 1 Then
 
                         ' Shape 1 is the button base and is never moved, so it is not counted.
@@ -387,8 +387,8 @@ Partial Public Class frmMain
             End If
 
             If Not objPPTApp Is Nothing Then
-                If objPPTApp.ActiveWindow.Selection.Type <> 0 Then
-                    If objPPTApp.ActiveWindow.Selection.Type = 2 Or objPPTApp.ActiveWindow.Selection.Type = 3 Then
+                If objPPTApp.ActiveWindow.Selection.Type <> PowerPoint.PpSelectionType.ppSelectionNone Then
+                    If objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionShapes Or objPPTApp.ActiveWindow.Selection.Type = PowerPoint.PpSelectionType.ppSelectionText Then
                         txtDisplacement.Enabled = False
                         ' Displacement only makes sense with more than one shape, because shape 1
                         ' stays in place.
