@@ -276,7 +276,6 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub read_shapes_tab_2()
-        Dim oShapeRange As PowerPoint.ShapeRange = Nothing
         Dim i As Integer
 
         System.Diagnostics.Debug.WriteLine("Enter Read_shapes2")

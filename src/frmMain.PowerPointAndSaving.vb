@@ -5,7 +5,6 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Public Sub read_shapes_3d_button()
-        Dim r As PowerPoint.ShapeRange = Nothing
         Debug.WriteLine("Enter Read_shapes3")
 
         Try
@@ -21,8 +20,8 @@ Partial Public Class frmMain
                         ' Converts points to pixels at 150 dpi using the slide ratio. Example: a
                         ' 144 pt wide shape on a 720 pt slide (1500 px) gives 144/720*1500 = 300
                         ' px.
-                        iShape1Width = CInt(Round(objPPTApp.ActiveWindow.Selection.ShapeRange(1).Width / objPPTApp.ActivePresentation.PageSetup.SlideWidth * gSlideWidth_150, 0))
-                        iShape1Height = CInt(Round(objPPTApp.ActiveWindow.Selection.ShapeRange(1).Height / objPPTApp.ActivePresentation.PageSetup.SlideHeight * gSlideHeight_150, 0))
+                        iShape1Width = Round(objPPTApp.ActiveWindow.Selection.ShapeRange(1).Width / objPPTApp.ActivePresentation.PageSetup.SlideWidth * gSlideWidth_150, 0)
+                        iShape1Height = Round(objPPTApp.ActiveWindow.Selection.ShapeRange(1).Height / objPPTApp.ActivePresentation.PageSetup.SlideHeight * gSlideHeight_150, 0)
 
                         Shape1Heigth.Text = "H: " & iShape1Height & " Pixel"
                         Shape1Width.Text = "W: " & iShape1Width & " Pixel"
@@ -292,17 +291,15 @@ Partial Public Class frmMain
         Return bResult
     End Function
 
-    Public Function strip_numbers_at_end(ByVal sPath As String) As String
+    Public Function strip_numbers_at_end(ByVal sName As String) As String
         Dim iNumer As Integer = 0
-        Dim sBase As String
 
-        sBase = sPath
         ' IsNumeric is tested on a growing tail of the string. It also accepts signs, so "v-2" is
         ' stripped to "v".
-        Do While iNumer < sBase.Length AndAlso IsNumeric(sBase.Substring(sBase.Length - (iNumer + 1), (iNumer + 1)))
+        Do While iNumer < sName.Length AndAlso IsNumeric(sName.Substring(sName.Length - (iNumer + 1), (iNumer + 1)))
             iNumer += 1
         Loop
-        Return sBase.Substring(0, sBase.Length - iNumer)
+        Return sName.Substring(0, sName.Length - iNumer)
 
     End Function
 

@@ -113,30 +113,21 @@ Public Class frmTools
 
     Private Sub panel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
     Handles HeaderPanel.MouseDown
-        Dim Button As Short = e.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = e.X
-        Dim Y As Single = e.Y
-
         mMusNede = True
         ' Grab offset inside the header panel, kept so the panel stays under the same point while
         ' dragging.
-        mXpos = X
-        mYpos = Y
+        mXpos = e.X
+        mYpos = e.Y
     End Sub
 
     Private Sub panel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
     Handles HeaderPanel.MouseMove
-        Dim Button As Short = e.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = e.X
-        Dim Y As Single = e.Y
         If mMusNede = True Then
             ' e.X is relative to the panel, which moves with the form, so the form shifts by the
             ' pointer's movement. Example: grabbed at X = 10, pointer now at X = 14, so the form
             ' moves 4 px right.
-            Me.Left = Me.Left - mXpos + X
-            Me.Top = Me.Top - mYpos + Y
+            Me.Left = Me.Left - mXpos + e.X
+            Me.Top = Me.Top - mYpos + e.Y
         End If
         ' Dragging the header must not leave a button command armed for the next activation.
         sLastButtonMouse = ""
